@@ -40,6 +40,29 @@ Public Structure SP_DEVINFO_DATA
     Public reserved As IntPtr
 End Structure
 
+''' <summary>
+''' A device property key: the GUID of its property set and the property's number in it. Field
+''' order and types must match the native DEVPROPKEY record.
+''' </summary>
+Public Structure DEVPROPKEY
+    Public fmtid As Guid
+    Public pid As UInteger
+
+    Public Sub New(guid As Guid, pid As UInteger)
+        fmtid = guid
+        Me.pid = pid
+    End Sub
+End Structure
+
+Public Enum CONFIGRET As UInteger
+    CR_NO_SUCH_DEVINST = &HD
+End Enum
+
+Public Enum SPDRP As UInteger
+    SPDRP_DEVICEDESC = 0
+    SPDRP_FRIENDLYNAME = &HC
+End Enum
+
 Public Enum DevProblemCodeFlags As UInteger
     CM_PROB_NO_PROBLEM = 0
     CM_PROB_NOT_CONFIGURED = 1

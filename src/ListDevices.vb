@@ -39,9 +39,9 @@ Class ListDevices
     ''' </summary>
     Public Shared Function GetAllDevices(present As PresentDevices) As List(Of SystemDevices)
         Try
-            Dim flag As UInt32 = DIGCF.DIGCF_ALLCLASSES
+            Dim flag As UInt32 = GetClassDevsFlags.AllClasses
             If present = PresentDevices.Present Then
-                flag = DIGCF.DIGCF_ALLCLASSES Or DIGCF.DIGCF_PRESENT
+                flag = GetClassDevsFlags.AllClasses Or GetClassDevsFlags.Present
             End If
 
             Dim listClasses As New List(Of SystemDevices)
@@ -54,7 +54,7 @@ Class ListDevices
             Dim i As Integer
             Dim guidNullPtr As Guid = Guid.Empty
             hDev = Apis.SetupDiGetClassDevs(guidNullPtr, IntPtr.Zero, IntPtr.Zero, flag)
-            If hDev.ToInt64 = 1 Then Return Nothing
+            If hDev.ToInt64 = -1 Then Return Nothing
 
             NextDevice = True
             i = 0
@@ -117,12 +117,12 @@ Class ListDevices
         ' text.
         Dim dicClass As Dictionary(Of Guid, String) = GetClassDevicesList(True, "{0}")
         For Each objCLS As Object In dicClass
-            Dim TxtDescription As String = ListDevices.DeviceClassDescription(New Guid(objCLS.ClassGuid.ToString))
+            Dim TxtDescription As String = ListDevices.DeviceClassDescription(New Guid(objCLS.Key.ToString))
             ' An empty SetupAPI description falls back to the class name.
             If TxtDescription = "" Then
-                TxtDescription = objCLS.ClassName
+                TxtDescription = objCLS.Value
             End If
-            Dim objGuid As Guid = objCLS.ClassGuid
+            Dim objGuid As Guid = objCLS.Key
             Dim CurrentClass As New SystemDevices(objGuid, TxtDescription)
             listClasses.Add(CurrentClass)
         Next
@@ -321,12 +321,12 @@ Class ListDevices
     ''' <returns>-1 if failed or 0 if success.</returns>
     Public Shared Function RemoveDevice(DevID As Integer, DevClassGuid As Guid) As Integer
         Try
-            Dim flag As UInt32 = DIGCF.DIGCF_ALLCLASSES
+            Dim flag As UInt32 = GetClassDevsFlags.AllClasses
             Dim hDev As IntPtr
             Dim NextDevice As Boolean
             Dim guid As Guid = Guid.Empty
             hDev = Apis.SetupDiGetClassDevs(guid, IntPtr.Zero, IntPtr.Zero, flag)
-            If hDev.ToInt64 = 1 Then Return -1
+            If hDev.ToInt64 = -1 Then Return -1
 
             NextDevice = True
             Dim i As UInt32 = 0

@@ -1,3 +1,14 @@
+Module Module_Main
+    ''' <summary>
+    ''' The HKCU key that holds the program's settings.
+    ''' </summary>
+    Friend Const configKeyName As String = "Software\DeviceManager"
+
+    Sub Main()
+        Application.Run(New MainForm)
+    End Sub
+End Module
+
 ''' <summary>
 ''' The backup folder is read and written under HKCU, so each Windows user keeps a separate setting.
 ''' Get and Set must use the same value name, "Backup_Directory".
