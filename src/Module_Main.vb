@@ -101,7 +101,7 @@ Public Class PropertyKeyInfo
                     ElseIf _Name = "DEVPKEY_Device_ConfigFlags" Then
                         Dim lst As New List(Of String)
                         For Each itm As DevNodeStatusFlags In [Enum].GetValues(GetType(DevNodeStatusFlags))
-                            If (val And itm) = itm Then
+                            If (val And itm) = (itm And UInteger.MaxValue) Then
                                 lst.Add(itm.ToString)
                             End If
                         Next
