@@ -47,4 +47,8 @@ Module Apis
     <DllImport("advapi32.dll", CharSet:=CharSet.Ansi, ExactSpelling:=True)>
     Public Function RegQueryValueA(hKey As IntPtr, lpSubKey As String, lpValue As StringBuilder, ByRef lpcbValue As UInteger) As Integer
     End Function
+
+    <DllImport("advapi32.dll")>
+    Public Function RegCloseKey(hKey As IntPtr) As Integer
+    End Function
 End Module

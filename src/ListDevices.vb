@@ -265,6 +265,7 @@ Class ListDevices
         'Get the class description from the registry
         DevicePresent = True
         ClassDescription = GetClassDescription(Key)
+        Apis.RegCloseKey(Key)
 
         'Ok, return success
         Return 0
@@ -340,6 +341,7 @@ Class ListDevices
                 If NextDevice Then
                     If devInfoData.devInst = DevID AndAlso devInfoData.classGuid = DevClassGuid Then
                         If Not Apis.SetupDiCallClassInstaller(DIF_REMOVE, hDev, devInfoData) Then
+                            Apis.SetupDiDestroyDeviceInfoList(hDev)
                             Throw New System.ComponentModel.Win32Exception(Marshal.GetLastWin32Error)
                         End If
                     End If

@@ -1,8 +1,9 @@
 /*
  * Stand-in for Windows' SetupAPI and configuration manager (setupapi.dll, cfgmgr32.dll, and the
- * one advapi32.dll call that reads a class key), for machines without Windows. It exports the ten
- * functions that DeviceManager's Apis module declares, with the same signatures, and serves them
- * from a device tree in the text file named by SETUPAPI_DEVICES, one line a class or a device:
+ * two advapi32.dll calls that read and close a class key), for machines without Windows. It exports
+ * the eleven functions that DeviceManager's Apis module declares, with the same signatures, and
+ * serves them from a device tree in the text file named by SETUPAPI_DEVICES, one line a class or a
+ * device:
  *   class {guid} description|default value of the class key   (no '|' part: no class key)
  *   device {guid} instance present|absent friendly name|device description
  * Removing a device rewrites the file without it. Mono passes strings as 8-bit text.
@@ -153,6 +154,13 @@ int RegQueryValueA(void *key, const char *subKey, char *value, uint32_t *size)
     loadTree(&scratch);
     if (index < 0 || index >= classCount || !classes[index].hasKey || (subKey && *subKey)) return ERROR_INVALID_HANDLE;
     return copyText(classes[index].keyValue, value, *size, size) ? 0 : ERROR_MORE_DATA;
+}
+
+/* A class key's handle holds nothing to release. */
+int RegCloseKey(void *key)
+{
+    (void)key;
+    return 0;
 }
 
 void *SetupDiGetClassDevs(const GUID *classGuid, const char *enumerator, void *parent, uint32_t flags)
