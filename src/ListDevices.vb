@@ -117,13 +117,12 @@ Class ListDevices
         ' text.
         Dim dicClass As Dictionary(Of Guid, String) = GetClassDevicesList(True, "{0}")
         For Each objCLS As Object In dicClass
-            Dim TxtDescription As String = ListDevices.DeviceClassDescription(New Guid(objCLS.Key.ToString))
+            Dim TxtDescription As String = ListDevices.DeviceClassDescription(objCLS.Key)
             ' An empty SetupAPI description falls back to the class name.
             If TxtDescription = "" Then
                 TxtDescription = objCLS.Value
             End If
-            Dim objGuid As Guid = objCLS.Key
-            Dim CurrentClass As New SystemDevices(objGuid, TxtDescription)
+            Dim CurrentClass As New SystemDevices(objCLS.Key, TxtDescription)
             listClasses.Add(CurrentClass)
         Next
     End Sub
