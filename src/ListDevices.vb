@@ -142,15 +142,9 @@ Class ListDevices
     Private Shared Function GetDeviceStatus(DevID As Integer) As Boolean
         Dim Status, ProblemNumber As UInt32
         Dim ReturnValue As CONFIGRET = Apis.CM_Get_DevNode_Status(Status, ProblemNumber, CUInt(DevID), 0)
-        Dim result As Boolean
         ' Only CR_NO_SUCH_DEVINST counts as hidden. Any other return code, including other
         ' failures, counts as present. Status and ProblemNumber are not read.
-        If ReturnValue = CONFIGRET.CR_NO_SUCH_DEVINST Then
-            result = True
-        Else
-            result = False
-        End If
-        Return result
+        Return ReturnValue = CONFIGRET.CR_NO_SUCH_DEVINST
     End Function
 
     Private Shared Function GetDeviceFriendlyName(DeviceInfoSet As IntPtr, DeviceInfoData As SP_DEVINFO_DATA) As String
